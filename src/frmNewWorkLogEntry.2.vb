@@ -1,0 +1,5 @@
+Imports Infragistics.Win.UltraWinGrid
+
+Partial Public Class frmNewWorkLogEntry
+    Inherits System.Windows.Forms.Form
+End Class
