@@ -149,8 +149,8 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class UltraGridBand
         ''' <summary>The bound table (Nothing when unbound).</summary>
         Friend Table As DataTable
-        ''' <summary>The grid showing this band, told of column and summary changes; Nothing for a combo.</summary>
-        Friend Grid As UltraGrid
+        ''' <summary>Run on column and summary changes by the control showing this band.</summary>
+        Friend OnChange As Action
         Public ReadOnly Property Columns As ColumnsCollection
         Public ReadOnly Property Summaries As New SummariesCollection(Me)
 
@@ -165,7 +165,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Friend Sub Changed()
-            If Grid IsNot Nothing Then Grid.ApplyLayout()
+            If OnChange IsNot Nothing Then OnChange()
         End Sub
     End Class
 
@@ -322,7 +322,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Value As Object
     End Class
 
-    Public Class SelectedRowsCollection
+    Public Class SelectedItems
         Public ReadOnly Property Rows As ObjectModel.ReadOnlyCollection(Of UltraGridRow)
         Friend Sub New(rows As List(Of UltraGridRow))
             Me.Rows = rows.AsReadOnly()
@@ -349,12 +349,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly m_Footer As New Label
         Private m_DataSource As Object
         Private m_Table As DataTable
+        Private m_AddRow As DataRow
 
         Public Event DoubleClickRow(sender As Object, e As DoubleClickRowEventArgs)
         Public ReadOnly Property DisplayLayout As New UltraGridLayout
 
         Public Sub New()
-            DisplayLayout.Bands(0).Grid = Me
+            DisplayLayout.Bands(0).OnChange = AddressOf ApplyLayout
             m_View.Dock = DockStyle.Fill
             m_View.AllowUserToAddRows = False
             m_View.BackgroundColor = SystemColors.Window
@@ -366,6 +367,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Controls.Add(m_Footer)
             AddHandler m_View.CellDoubleClick, AddressOf View_CellDoubleClick
             AddHandler m_View.DataBindingComplete, Sub() ApplyLayout()
+            AddHandler m_View.Enter, AddressOf View_Enter
             AddHandler m_View.Leave, AddressOf View_Leave
         End Sub
 
@@ -375,13 +377,20 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return m_DataSource
             End Get
             Set(value As Object)
-                If m_Table IsNot Nothing Then RemoveHandler m_Table.DefaultView.ListChanged, AddressOf Table_ListChanged
+                If m_Table IsNot Nothing Then
+                    RemoveHandler m_Table.DefaultView.ListChanged, AddressOf Table_ListChanged
+                    RemoveHandler m_Table.RowChanged, AddressOf Table_RowChanged
+                End If
+                m_AddRow = Nothing
                 m_DataSource = value
                 Dim ds As DataSet = TryCast(value, DataSet)
                 m_Table = If(ds Is Nothing, TryCast(value, DataTable), If(ds.Tables.Count > 0, ds.Tables(0), Nothing))
                 DisplayLayout.Bands(0).Table = m_Table
                 m_View.DataSource = m_Table
-                If m_Table IsNot Nothing Then AddHandler m_Table.DefaultView.ListChanged, AddressOf Table_ListChanged
+                If m_Table IsNot Nothing Then
+                    AddHandler m_Table.DefaultView.ListChanged, AddressOf Table_ListChanged
+                    AddHandler m_Table.RowChanged, AddressOf Table_RowChanged
+                End If
                 ApplyLayout()
             End Set
         End Property
@@ -400,13 +409,13 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         ''' <summary>The rows the user selected, in the grid's order.</summary>
-        Public ReadOnly Property Selected As SelectedRowsCollection
+        Public ReadOnly Property Selected As SelectedItems
             Get
                 Dim rows As New List(Of UltraGridRow)
                 For Each r As DataGridViewRow In m_View.Rows
                     If r.Selected AndAlso MakeRow(r) IsNot Nothing Then rows.Add(MakeRow(r))
                 Next
-                Return New SelectedRowsCollection(rows)
+                Return New SelectedItems(rows)
             End Get
         End Property
 
@@ -421,36 +430,70 @@ Namespace Infragistics.Win.UltraWinGrid
             If row IsNot Nothing Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(row))
         End Sub
 
+        ''' <summary>
+        ''' Adding rows (AllowAddNew): while the grid has the focus, a blank row at the bottom of the table
+        ''' takes the new row; left blank, it is dropped again when the focus leaves. The DataGridView's
+        ''' own new row is not used: Mono's fails when the row is committed into a bound table.
+        ''' </summary>
+        Private Sub View_Enter(sender As Object, e As EventArgs)
+            Dim o As UltraGridOverride = DisplayLayout.Override
+            Dim canAdd As Boolean = o.AllowUpdate <> DefaultableBoolean.False AndAlso (o.AllowAddNew = AllowAddNew.Yes OrElse o.AllowAddNew = AllowAddNew.FixedAddRowOnBottom)
+            If m_Table Is Nothing OrElse m_AddRow IsNot Nothing OrElse Not canAdd Then Return
+            m_AddRow = m_Table.NewRow()
+            m_Table.Rows.Add(m_AddRow)
+        End Sub
+
         ''' <summary>Commits the row being edited to the table when the user leaves the grid.</summary>
         Private Sub View_Leave(sender As Object, e As EventArgs)
             If m_Table Is Nothing Then Return
             m_View.EndEdit()
             m_View.BindingContext(m_View.DataSource).EndCurrentEdit()
+            If m_AddRow IsNot Nothing AndAlso m_AddRow.RowState = DataRowState.Added AndAlso IsBlank(m_AddRow) Then m_AddRow.Delete()
+            m_AddRow = Nothing
         End Sub
+
+        ''' <summary>Once the blank row is filled in, another one is offered.</summary>
+        Private Sub Table_RowChanged(sender As Object, e As DataRowChangeEventArgs)
+            If e.Row IsNot m_AddRow OrElse IsBlank(e.Row) Then Return
+            m_AddRow = Nothing
+            BeginInvoke(New Action(Sub() If m_View.ContainsFocus Then View_Enter(Me, EventArgs.Empty)))
+        End Sub
+
+        Private Shared Function IsBlank(row As DataRow) As Boolean
+            For Each v As Object In row.ItemArray
+                If Convert.ToString(v) <> "" Then Return False
+            Next
+            Return True
+        End Function
 
         Private Sub Table_ListChanged(sender As Object, e As ComponentModel.ListChangedEventArgs)
             ShowSummaries()
         End Sub
 
-        ''' <summary>Applies the Allow... settings, the column settings and the summaries.</summary>
+        ''' <summary>
+        ''' Applies the Allow... settings, the column settings and the summaries. Only what differs is
+        ''' set: the DataGridView resets its rows and selection on some of these even when unchanged.
+        ''' </summary>
         Friend Sub ApplyLayout()
             Dim o As UltraGridOverride = DisplayLayout.Override
             Dim canEdit As Boolean = o.AllowUpdate <> DefaultableBoolean.False
-            m_View.ReadOnly = Not canEdit
-            m_View.AllowUserToAddRows = canEdit AndAlso (o.AllowAddNew = AllowAddNew.Yes OrElse o.AllowAddNew = AllowAddNew.FixedAddRowOnBottom)
-            m_View.AllowUserToDeleteRows = o.AllowDelete <> DefaultableBoolean.False
-            m_View.SelectionMode = If(canEdit, DataGridViewSelectionMode.RowHeaderSelect, DataGridViewSelectionMode.FullRowSelect)
-            m_View.RowHeadersVisible = o.RowSelectors <> DefaultableBoolean.False
+            Dim canDelete As Boolean = o.AllowDelete <> DefaultableBoolean.False
+            Dim mode As DataGridViewSelectionMode = If(canEdit, DataGridViewSelectionMode.RowHeaderSelect, DataGridViewSelectionMode.FullRowSelect)
+            If m_View.ReadOnly = canEdit Then m_View.ReadOnly = Not canEdit
+            If m_View.AllowUserToDeleteRows <> canDelete Then m_View.AllowUserToDeleteRows = canDelete
+            If m_View.SelectionMode <> mode Then m_View.SelectionMode = mode
+            If m_View.RowHeadersVisible <> (o.RowSelectors <> DefaultableBoolean.False) Then m_View.RowHeadersVisible = Not m_View.RowHeadersVisible
             If m_Table IsNot Nothing Then
                 For Each c As DataGridViewColumn In m_View.Columns
                     If Not m_Table.Columns.Contains(c.DataPropertyName) Then Continue For
-                    c.HeaderText = m_Table.Columns(c.DataPropertyName).Caption
+                    Dim caption As String = m_Table.Columns(c.DataPropertyName).Caption
+                    If c.HeaderText <> caption Then c.HeaderText = caption
                     Dim col As UltraGridColumn = DisplayLayout.Bands(0).Columns.Find(c.DataPropertyName)
                     If col Is Nothing Then Continue For
-                    c.Visible = Not col.Hidden
-                    c.DefaultCellStyle.Format = col.Format
-                    If col.MinWidth > 0 Then c.MinimumWidth = col.MinWidth
-                    If col.Width > 0 Then c.Width = Math.Max(col.Width, c.MinimumWidth)
+                    If c.Visible = col.Hidden Then c.Visible = Not col.Hidden
+                    If c.DefaultCellStyle.Format <> col.Format Then c.DefaultCellStyle.Format = col.Format
+                    If col.MinWidth > 0 AndAlso c.MinimumWidth <> col.MinWidth Then c.MinimumWidth = col.MinWidth
+                    If col.Width > 0 AndAlso c.Width <> Math.Max(col.Width, c.MinimumWidth) Then c.Width = Math.Max(col.Width, c.MinimumWidth)
                 Next
             End If
             ShowSummaries()
@@ -462,7 +505,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If m_Table IsNot Nothing Then
                 For Each s As KeyValuePair(Of String, UltraGridColumn) In DisplayLayout.Bands(0).Summaries.Items
                     If Not m_Table.Columns.Contains(s.Value.Key) Then Continue For
-                    Dim total, d As Double
+                    Dim total As Double = 0, d As Double
                     For Each r As DataRowView In m_Table.DefaultView
                         If Double.TryParse(Convert.ToString(r(s.Value.Key)), d) Then total += d
                     Next
@@ -513,6 +556,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Sub New()
             DrawMode = DrawMode.OwnerDrawFixed
+            DisplayLayout.Bands(0).OnChange = AddressOf SizeList
         End Sub
 
         Public Shadows Property DataSource As Object
@@ -589,6 +633,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Next
             End If
             EndUpdate()
+            SizeList()
             m_Busy = False
             If m_Table Is Nothing Then
                 CheckValueChanged()
@@ -709,8 +754,9 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' it (the added part selected), so typed text picks a row as the callers expect.
         ''' </summary>
         Private Sub AutoComplete()
+            If m_Busy Then Return
             Dim t As String = MyBase.Text
-            Dim typing As Boolean = Not m_Busy AndAlso ContainsFocus AndAlso m_Style = UltraComboStyle.DropDown AndAlso
+            Dim typing As Boolean = ContainsFocus AndAlso m_Style = UltraComboStyle.DropDown AndAlso
                 t.Length > m_Typed.Length AndAlso t.StartsWith(m_Typed, StringComparison.OrdinalIgnoreCase) AndAlso SelectionStart = t.Length
             m_Typed = t
             If Not typing Then Return
@@ -725,8 +771,11 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        ''' <summary>Text matching a row in another case takes the row's text.</summary>
         Protected Overrides Sub OnValidating(e As ComponentModel.CancelEventArgs)
-            If m_Table IsNot Nothing AndAlso FindText(MyBase.Text) < 0 AndAlso MyBase.Text <> "" Then
+            Dim i As Integer = FindText(MyBase.Text)
+            If i >= 0 AndAlso MyBase.Text <> CStr(Items(i)) Then Pick(i)
+            If m_Table IsNot Nothing AndAlso i < 0 AndAlso MyBase.Text <> "" Then
                 RaiseEvent ItemNotInList(Me, New UltraWinEditors.ValidationErrorEventArgs())
                 If LimitToList AndAlso FindText(MyBase.Text) < 0 AndAlso MyBase.Text <> "" Then e.Cancel = True
             End If
@@ -748,26 +797,32 @@ Namespace Infragistics.Win.UltraWinGrid
             Return cols
         End Function
 
-        Protected Overrides Sub OnDropDown(e As EventArgs)
+        ''' <summary>Makes the list as wide as its shown columns.</summary>
+        Private Sub SizeList()
             Dim total As Integer = 0
             For Each c As KeyValuePair(Of String, Integer) In ShownColumns()
                 total += c.Value
             Next
             DropDownWidth = Math.Max(Width, total)
+        End Sub
+
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            SizeList()
             MyBase.OnDropDown(e)
         End Sub
 
         Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
             e.DrawBackground()
             If e.Index >= 0 AndAlso e.Index < m_Rows.Count Then
+                Dim fore As Color = If(Enabled, e.ForeColor, SystemColors.GrayText)
                 Const flags As TextFormatFlags = TextFormatFlags.SingleLine Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
                 If (e.State And DrawItemState.ComboBoxEdit) <> 0 Then
-                    TextRenderer.DrawText(e.Graphics, CStr(Items(e.Index)), e.Font, e.Bounds, e.ForeColor, flags)
+                    TextRenderer.DrawText(e.Graphics, CStr(Items(e.Index)), e.Font, e.Bounds, fore, flags)
                 Else
                     Dim x As Integer = e.Bounds.X
                     For Each c As KeyValuePair(Of String, Integer) In ShownColumns()
                         Dim cell As New Rectangle(x, e.Bounds.Y, c.Value - 4, e.Bounds.Height)
-                        TextRenderer.DrawText(e.Graphics, Convert.ToString(m_Rows(e.Index)(c.Key)), e.Font, cell, e.ForeColor, flags)
+                        TextRenderer.DrawText(e.Graphics, Convert.ToString(m_Rows(e.Index)(c.Key)), e.Font, cell, fore, flags)
                         x += c.Value
                     Next
                 End If
