@@ -134,7 +134,7 @@ Partial Public Class frmNewWorkLogEntry
         cmdInsWorklog.Parameters.AddWithValue("@EmployeeNo", CStr(m_Employee.Value))
         cmdInsWorklog.Parameters.AddWithValue("@Comment", Replace(CStr(m_Comments.Value), "'", ""))
         cmdInsWorklog.Parameters.AddWithValue("@TotHour", IIf(CStr(m_Hours.Value) = "", "0", CStr(m_Hours.Value)))
-        cmdInsWorklog.Parameters.AddWithValue("@HourlySalary", IIf(CStr(m_Hours.Value) = "", "0", CStr(m_Hours.Value)))
+        cmdInsWorklog.Parameters.AddWithValue("@HourlySalary", GetNormalRateOfEmployee())
         cmdInsWorklog.Parameters.AddWithValue("@StartDate", m_DateStart.Value)
         cmdInsWorklog.Parameters.AddWithValue("@EndDate", m_DateEnd.Value)
         cmdInsWorklog.Parameters.AddWithValue("@TotCost", labora_rate)

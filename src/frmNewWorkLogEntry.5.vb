@@ -142,7 +142,7 @@ Partial Public Class frmNewWorkLogEntry
             cmdQuery.Parameters.AddWithValue("?", Replace(m_Comments.Text, "'", ""))
             ' Empty hours are sent as "0".
             cmdQuery.Parameters.AddWithValue("?", IIf(CStr(m_Hours.Value) = "", "0", Convert.ToString(m_Hours.Value)))
-            cmdQuery.Parameters.AddWithValue("?", IIf(CStr(m_Hours.Value) = "", "0", Convert.ToString(m_Hours.Value)))
+            cmdQuery.Parameters.AddWithValue("?", CStr(GetNormalRateOfEmployee()))
             cmdQuery.Parameters.AddWithValue("?", CStr(LaborCost))
             cmdQuery.Parameters.AddWithValue("?", txtLaborId.Text)
             cmdQuery.ExecuteNonQuery()

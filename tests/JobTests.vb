@@ -8,59 +8,8 @@ Imports WorkLog
 ''' One short test a job of shared/DESIGN.md, driving the forms as the program does, on a database
 ''' file made for the test.
 ''' </summary>
-<Collection("forms")>
 Public Class JobTests
-    Implements IDisposable
-
-    Protected ReadOnly Path As String = TestDb.Create()
-    Protected ReadOnly Today As String = Date.Today.ToString("yyyy-MM-dd HH:mm:ss")
-
-    Public Sub New()
-        Dim settings As Global.WorkLog.My.MySettings = Global.WorkLog.My.MySettings.Default
-        settings.ConnectionPath = Path
-        settings.OverideNonPmDesc = 0
-        settings.OveridePmDesc = 0
-        settings.DisableCloseWO = 0
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For pass As Integer = 1 To 3
-            For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                open.Dispose()
-            Next
-        Next
-    End Sub
-
-    Protected Function LoggedIn() As frmWorkLogEntry
-        Dim login As New frmLogin
-        login.Show()
-        login.txtLogin.Text = "ali"
-        login.txtPassword.Text = "secret"
-        login.cmdLogin.PerformClick()
-        Return Application.OpenForms.OfType(Of frmWorkLogEntry)().Last()
-    End Function
-
-    ''' <summary>A log of today on order 41 with its labour row, as a saved entry leaves them.</summary>
-    Protected Sub AddLog(ByVal employee As String, ByVal hours As Double, ByVal downtime As Double, Optional ByVal order As String = "0000000041")
-        TestDb.Rows(Path, "INSERT INTO WorkorderLabor (WorkorderNo, EmployeeNo, TotHour, HourlySalary, StartDate, EndDate, TotCost) VALUES (?, ?, ?, 25, ?, ?, 0)",
-                    order, employee, hours, Today, Today)
-        TestDb.Rows(Path, "INSERT INTO ShiftLog (DT, Shift, EmployeeNo, Hours, WorkOrderNo, Status, Asset, Done, FailureCode, DownTime, Comments, LocationNo, DateStart, DateEnd, LaborCode) " &
-                    "VALUES (?, 'A', ?, ?, ?, 1, 'A1', 'No', 'FC1', ?, 'Checked', 'L1', ?, ?, (SELECT Max(WorkorderLaborID) FROM WorkorderLabor))",
-                    Today, employee, hours, order, downtime, Today, Today)
-    End Sub
-
-    Protected Shared Function Shown(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid) As DataTable
-        Return DirectCast(grid.DataSource, DataSet).Tables(0)
-    End Function
-
-    ''' <summary>Opens the first log of the list for editing, hands the entry form to edit, and closes it.</summary>
-    Protected Function Edit(ByVal list As frmWorkLogEntry, ByVal change As Action(Of frmNewWorkLogEntry), ParamArray ByVal answers() As String) As List(Of String)
-        Return Ui.Run(Sub() GridMouse.DoubleClickRow(list.lstWorkLog, 0),
-                      Sub(f)
-                          change(DirectCast(f, frmNewWorkLogEntry))
-                          f.Close()
-                      End Sub, answers)
-    End Function
+    Inherits FormsTest
 
     <Fact>
     Public Sub Job01_StartShowsTheLoginAndAsksForADatabaseWhenTheSavedOneIsMissing()
@@ -156,7 +105,7 @@ Public Class JobTests
         Assert.Equal({"A2", "L2", "Noise", vbCrLf & "Greased"}, {order("AssetNo"), order("LocationNo"), order("ProblemDescription"), order("ActionTaken")})
         Assert.Equal({1L, 3L, 2L}, {order("WorkStatus"), order("WorkType"), order("WOTrade")})
         Dim labour As DataRow = TestDb.Rows(Path, "SELECT * FROM WorkorderLabor").Rows(0)
-        Assert.Equal(50.0, CDbl(labour("TotCost")))
+        Assert.Equal({25.0, 50.0}, {CDbl(labour("HourlySalary")), CDbl(labour("TotCost"))})
         Dim log As DataRow = TestDb.Rows(Path, "SELECT * FROM ShiftLog").Rows(0)
         Assert.Equal({"0000000042", "E1", "A"}, {log("WorkOrderNo"), log("EmployeeNo"), log("Shift")})
         Assert.Equal(labour("WorkorderLaborID"), log("LaborCode"))
@@ -181,7 +130,7 @@ Public Class JobTests
         Dim log As DataRow = TestDb.Rows(Path, "SELECT * FROM ShiftLog").Rows(0)
         Assert.Equal({3.0, "Replaced seal"}, {log("Hours"), log("Comments")})
         Dim labour As DataRow = TestDb.Rows(Path, "SELECT * FROM WorkorderLabor").Rows(0)
-        Assert.Equal({3.0, 75.0}, {CDbl(labour("TotHour")), CDbl(labour("TotCost"))})
+        Assert.Equal({3.0, 25.0, 75.0}, {CDbl(labour("TotHour")), CDbl(labour("HourlySalary")), CDbl(labour("TotCost"))})
     End Sub
 
     <Fact>

@@ -46,7 +46,7 @@ Friend Module Ui
         If Now > Deadline Then
             Failure = New TimeoutException("a window was left open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).Select(Function(f) f.Text)))
             For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                open.Close()
+                open.Dispose()
             Next
             Return
         End If
@@ -74,7 +74,7 @@ Friend Module Ui
             handler(open)
         Catch ex As Exception
             Failure = ex
-            open.Close()
+            open.Dispose()
         End Try
     End Sub
 End Module

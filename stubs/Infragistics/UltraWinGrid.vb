@@ -217,8 +217,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Me.Key = key
         End Sub
 
-        Public ReadOnly Property Band As UltraGridBand
-        Public ReadOnly Property Key As String
+        Friend ReadOnly Property Band As UltraGridBand
+        Friend ReadOnly Property Key As String
 
         Public Property Hidden As Boolean
             Get
