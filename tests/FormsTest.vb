@@ -50,6 +50,14 @@ Public MustInherit Class FormsTest
         Return DirectCast(grid.DataSource, DataSet).Tables(0)
     End Function
 
+    ''' <summary>Logs in and lists a log of today (on order 41 unless another is given).</summary>
+    Protected Function ListWithALog(Optional ByVal order As String = "0000000041") As frmWorkLogEntry
+        Dim list As frmWorkLogEntry = LoggedIn()
+        AddLog("E1", 2, 0, order)
+        list.PopulateWorkLogList()
+        Return list
+    End Function
+
     ''' <summary>Opens a new entry from the list, hands it to fill, and closes it when it is left open.</summary>
     Protected Function NewEntry(ByVal list As frmWorkLogEntry, ByVal fill As Action(Of frmNewWorkLogEntry), ParamArray ByVal answers() As String) As List(Of String)
         Return Ui.Run(Sub() list.btnNewEntry.PerformClick(),

@@ -86,20 +86,18 @@ Public Class JobTests
     <Fact>
     Public Sub Job05_NewEntryNumbersANewOrderAndWritesItsLabourAndLogRows()
         Dim list As frmWorkLogEntry = LoggedIn()
-        Dim messages = Ui.Run(Sub() list.btnNewEntry.PerformClick(),
-                              Sub(f)
-                                  Dim entry = DirectCast(f, frmNewWorkLogEntry)
-                                  entry.m_Shift.Text = "A"
-                                  entry.m_Employee.Value = "E1"
-                                  entry.cmdNewWo.PerformClick()
-                                  entry.m_Assets.Value = "A2"
-                                  entry.cboWorkTrade.Value = 2
-                                  entry.m_Done.Value = "No"
-                                  entry.m_Hours.Text = "2"
-                                  entry.txtProbDesc.Text = "Noise"
-                                  entry.m_Comments.Text = "Greased"
-                                  entry.btnSave.PerformClick()
-                              End Sub)
+        Dim messages = NewEntry(list, Sub(entry)
+                                          entry.m_Shift.Text = "A"
+                                          entry.m_Employee.Value = "E1"
+                                          entry.cmdNewWo.PerformClick()
+                                          entry.m_Assets.Value = "A2"
+                                          entry.cboWorkTrade.Value = 2
+                                          entry.m_Done.Value = "No"
+                                          entry.m_Hours.Text = "2"
+                                          entry.txtProbDesc.Text = "Noise"
+                                          entry.m_Comments.Text = "Greased"
+                                          entry.btnSave.PerformClick()
+                                      End Sub)
         Assert.Equal({"Work Log Created"}, messages)
         Dim order As DataRow = TestDb.Rows(Path, "SELECT * FROM workorders WHERE WorkorderNo = '0000000042'").Rows(0)
         Assert.Equal({"A2", "L2", "Noise", vbCrLf & "Greased"}, {order("AssetNo"), order("LocationNo"), order("ProblemDescription"), order("ActionTaken")})
@@ -114,9 +112,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job06_EditingAnEntryFillsItsFieldsAndUpdatesTheLogAndLabour()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0)
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       Assert.Equal("Update", entry.btnSave.Text)
                                       Assert.Equal({"0000000041", "E1", "Pump", "Ali", "Leak"}, {entry.m_WorkorderNo.Text, entry.m_Employee.Text, entry.txtAssetNo.Text, entry.txtEmployeeName.Text, entry.txtProbDesc.Text})
@@ -135,9 +131,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job07_MaterialsArePickedCheckedAddedSavedAndDeleted()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0)
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       Assert.True(entry.tbWorkLog.Tabs(1).Visible)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(1).TabPage
@@ -158,9 +152,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job08_DirectIssuesAreAddedAtOnceListedWithTotalsAndDeleted()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0)
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(2).TabPage
                                       entry.cboDirectIssue.Text = "Painting"
@@ -203,27 +195,25 @@ Public Class JobTests
     <Fact>
     Public Sub Job10_EntryHelpersWorkOutHoursMergeTimesCheckNumbersAndFillDescriptions()
         Dim list As frmWorkLogEntry = LoggedIn()
-        Dim messages = Ui.Run(Sub() list.btnNewEntry.PerformClick(),
-                              Sub(f)
-                                  Dim entry = DirectCast(f, frmNewWorkLogEntry)
-                                  entry.m_DateStart.Value = New Date(2026, 3, 4, 8, 0, 0)
-                                  entry.txtEndTime.Focus()
-                                  entry.txtEndTime.Text = "10:20"
-                                  entry.m_Hours.Focus()
-                                  Assert.Equal(New Date(Now.Year, Now.Month, Now.Day, 10, 20, 0), entry.m_DateEnd.Value)
-                                  entry.m_DateEnd.Value = New Date(2026, 3, 4, 10, 20, 0)
-                                  entry.cmdCalculateManHours.PerformClick()
-                                  Assert.Equal("2.33", entry.m_Hours.Text)
-                                  entry.m_Hours.Text = "2.33x"
-                                  Assert.Equal("2.33", entry.m_Hours.Text)
-                                  entry.m_Assets.Value = "A2"
-                                  Assert.Equal({"Compressor", "L2", "Workshop"}, {entry.txtAssetNo.Text, entry.m_Location.Text, entry.txtLocationDesc.Text})
-                                  entry.m_Employee.Focus()
-                                  entry.m_Employee.Value = "E2"
-                                  entry.m_Hours.Focus()
-                                  Assert.Equal("Siti", entry.txtEmployeeName.Text)
-                                  entry.Close()
-                              End Sub)
+        Dim messages = NewEntry(list, Sub(entry)
+                                          entry.m_DateStart.Value = New Date(2026, 3, 4, 8, 0, 0)
+                                          entry.txtEndTime.Focus()
+                                          entry.txtEndTime.Text = "10:20"
+                                          entry.m_Hours.Focus()
+                                          Assert.Equal(New Date(Now.Year, Now.Month, Now.Day, 10, 20, 0), entry.m_DateEnd.Value)
+                                          entry.m_DateEnd.Value = New Date(2026, 3, 4, 10, 20, 0)
+                                          entry.cmdCalculateManHours.PerformClick()
+                                          Assert.Equal("2.33", entry.m_Hours.Text)
+                                          entry.m_Hours.Text = "2.33x"
+                                          Assert.Equal("2.33", entry.m_Hours.Text)
+                                          entry.m_Assets.Value = "A2"
+                                          Assert.Equal({"Compressor", "L2", "Workshop"}, {entry.txtAssetNo.Text, entry.m_Location.Text, entry.txtLocationDesc.Text})
+                                          entry.m_Employee.Focus()
+                                          entry.m_Employee.Value = "E2"
+                                          entry.m_Hours.Focus()
+                                          Assert.Equal("Siti", entry.txtEmployeeName.Text)
+                                          entry.Close()
+                                      End Sub)
         Assert.Equal({"Invalid Number of hours entered"}, messages)
     End Sub
 
@@ -261,17 +251,15 @@ Public Class JobTests
         list.mnOverNonPm.PerformClick()
         Assert.True(list.mnOverNonPm.Checked)
         Assert.Equal(1, Global.WorkLog.My.MySettings.Default.OverideNonPmDesc)
-        Ui.Run(Sub() list.btnNewEntry.PerformClick(),
-               Sub(f)
-                   Dim entry = DirectCast(f, frmNewWorkLogEntry)
-                   entry.m_Shift.Text = "A"
-                   entry.m_Employee.Value = "E1"
-                   entry.m_WorkorderNo.Text = "0000000041"
-                   entry.GetWorktypeFromWorkorder("0000000041")
-                   entry.m_Status.Value = 1
-                   entry.m_Comments.Text = "Tightened"
-                   entry.btnSave.PerformClick()
-               End Sub)
+        NewEntry(list, Sub(entry)
+                           entry.m_Shift.Text = "A"
+                           entry.m_Employee.Value = "E1"
+                           entry.m_WorkorderNo.Text = "0000000041"
+                           entry.GetWorktypeFromWorkorder("0000000041")
+                           entry.m_Status.Value = 1
+                           entry.m_Comments.Text = "Tightened"
+                           entry.btnSave.PerformClick()
+                       End Sub)
         Assert.Equal("Leak" & vbCrLf & "Tightened", TestDb.Value(Path, "SELECT ProblemDescription FROM workorders WHERE WorkorderNo = '0000000041'"))
     End Sub
 

@@ -132,9 +132,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub ClosingAPreventiveOrderFromAnEditClosesItsScheduleWithTheNextDate()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0, "0000000040")
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog("0000000040")
         Dim done As New Date(2026, 5, 30, 16, 0, 0)
         Dim messages = Edit(list, Sub(entry)
                                       Assert.True(entry.m_Assets.ReadOnly)
@@ -153,9 +151,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub EditingALogOfAClosedOrderLocksTheEntry()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0, "0000000039")
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog("0000000039")
         Edit(list, Sub(entry)
                        Assert.False(entry.btnSave.Enabled)
                        Assert.False(entry.cmdAdd.Enabled)
@@ -166,9 +162,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub Materials_AreCheckedAgainstTheStockBalanceUnlessNegativeIsAllowedAndUnsavedRowsGoWithoutAsking()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0)
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(1).TabPage
                                       Dim add = Sub(part As String, quantity As String)
@@ -190,9 +184,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub DirectIssue_RefusesAMissingDescriptionQuantityOrPrice()
-        Dim list As frmWorkLogEntry = LoggedIn()
-        AddLog("E1", 2, 0)
-        list.PopulateWorkLogList()
+        Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(2).TabPage
                                       entry.cmdDIAdd.PerformClick()
