@@ -46,6 +46,11 @@ Public MustInherit Class FormsTest
                     Today, employee, hours, order, downtime, Today, Today)
     End Sub
 
+    ''' <summary>The first column of what a query gives, as stored.</summary>
+    Protected Function Column(ByVal sql As String) As Object()
+        Return TestDb.Rows(Path, sql).Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray()
+    End Function
+
     Protected Shared Function Shown(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid) As DataTable
         Return DirectCast(grid.DataSource, DataSet).Tables(0)
     End Function

@@ -147,7 +147,7 @@ Public Class JobTests
                                       entry.cmdDelete.PerformClick()
                                   End Sub, "OK", "Yes")
         Assert.Equal({"Work Log Updated", "Are you sure you want to delete this record?"}, messages)
-        Assert.Equal({2L}, TestDb.Rows(Path, "SELECT IssueID FROM Issue").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray())
+        Assert.Equal({2L}, Column("SELECT IssueID FROM Issue"))
     End Sub
 
     <Fact>
@@ -242,7 +242,7 @@ Public Class JobTests
                    table.Rows.Add("Night")
                    shifts.btnSave.PerformClick()
                End Sub)
-        Assert.Equal({"Day", "Night"}, TestDb.Rows(Path, "SELECT ShiftTypes FROM ShiftType ORDER BY ShiftTypes").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal({"Day", "Night"}, Column("SELECT ShiftTypes FROM ShiftType ORDER BY ShiftTypes"))
     End Sub
 
     <Fact>

@@ -25,10 +25,6 @@ Public Class RuleTests
         entry.m_Status.Value = 1
     End Sub
 
-    Private Function Column(ByVal sql As String) As Object()
-        Return TestDb.Rows(Path, sql).Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray()
-    End Function
-
     <Fact>
     Public Sub Login_RefusesEmptyFieldsAndAWrongPassword()
         Dim login As New frmLogin

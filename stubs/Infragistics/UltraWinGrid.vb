@@ -383,8 +383,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
                 m_AddRow = Nothing
                 m_DataSource = value
-                Dim ds As DataSet = TryCast(value, DataSet)
-                m_Table = If(ds Is Nothing, TryCast(value, DataTable), If(ds.Tables.Count > 0, ds.Tables(0), Nothing))
+                m_Table = UltraGrid.BoundTable(value)
                 DisplayLayout.Bands(0).Table = m_Table
                 m_View.DataSource = m_Table
                 If m_Table IsNot Nothing Then
@@ -394,6 +393,12 @@ Namespace Infragistics.Win.UltraWinGrid
                 ApplyLayout()
             End Set
         End Property
+
+        ''' <summary>The table a DataSource shows: a DataSet's first table, a DataTable, or Nothing.</summary>
+        Friend Shared Function BoundTable(source As Object) As DataTable
+            Dim ds As DataSet = TryCast(source, DataSet)
+            Return If(ds Is Nothing, TryCast(source, DataTable), If(ds.Tables.Count > 0, ds.Tables(0), Nothing))
+        End Function
 
         ''' <summary>The bound table (for the exporter).</summary>
         Friend ReadOnly Property Table As DataTable
@@ -565,8 +570,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As Object)
                 m_DataSource = value
-                Dim ds As DataSet = TryCast(value, DataSet)
-                m_Table = If(ds Is Nothing, TryCast(value, DataTable), If(ds.Tables.Count > 0, ds.Tables(0), Nothing))
+                m_Table = UltraGrid.BoundTable(value)
                 FillList()
             End Set
         End Property
