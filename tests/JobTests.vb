@@ -153,6 +153,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job08_DirectIssuesAreAddedAtOnceListedWithTotalsAndDeleted()
         Dim list As frmWorkLogEntry = ListWithALog()
+        TestDb.Rows(Path, "DELETE FROM Direct")
         Dim messages = Edit(list, Sub(entry)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(2).TabPage
                                       entry.cboDirectIssue.Text = "Painting"
@@ -160,15 +161,15 @@ Public Class JobTests
                                       entry.txtDiQty.Text = "2"
                                       entry.txtDiUnitPrice.Text = "3"
                                       entry.cmdDIAdd.PerformClick()
-                                      Assert.Equal(2, Shown(entry.lstDirectList).Rows.Count)
-                                      Assert.Contains("106.00", entry.lstDirectList.Controls.OfType(Of Label)().Single().Text)
+                                      Assert.Equal("6.00", GridMouse.View(entry.lstDirectList).Rows(0).Cells("Total Price").FormattedValue)
+                                      Assert.Contains("Total Price = 6.00", entry.lstDirectList.Controls.OfType(Of Label)().Single().Text)
                                       Assert.Equal("PO9", TestDb.Value(Path, "SELECT PRNo FROM Direct WHERE StockDesc = 'Painting'"))
                                       GridMouse.SelectRow(entry.lstDirectList, 0)
                                       entry.cmdDeleteDi.PerformClick()
-                                      Assert.Equal(1, Shown(entry.lstDirectList).Rows.Count)
+                                      Assert.Equal(0, Shown(entry.lstDirectList).Rows.Count)
                                   End Sub, "Yes")
         Assert.Equal({"Are you sure you want to delete this record?"}, messages)
-        Assert.Equal(1L, TestDb.Value(Path, "SELECT Count(*) FROM Direct"))
+        Assert.Equal(0L, TestDb.Value(Path, "SELECT Count(*) FROM Direct"))
     End Sub
 
     <Fact>

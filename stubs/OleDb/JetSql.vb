@@ -59,7 +59,10 @@ Namespace Global.System.Data.OleDb
             End Select
         End Function
 
-        ''' <summary>A computed column's type, from its values: whole numbers, numbers, dates or text.</summary>
+        ''' <summary>
+        ''' A computed column's type, from its values: whole numbers, numbers, dates or text; Object when
+        ''' it has no values, so a later fill of the same table keeps the values' own type.
+        ''' </summary>
         Friend Shared Function ComputedType(ByVal rows As Collections.Generic.List(Of Object()), ByVal column As Integer) As Type
             Dim whole, number, dates, text As Boolean
             Dim big As Boolean
@@ -75,14 +78,15 @@ Namespace Global.System.Data.OleDb
                     If Date.TryParseExact(CStr(value), StoredDate, CultureInfo.InvariantCulture, DateTimeStyles.None, parsed) Then dates = True Else text = True
                 End If
             Next
-            If text OrElse (dates AndAlso (whole OrElse number)) OrElse Not (whole OrElse number OrElse dates) Then Return GetType(String)
+            If Not (whole OrElse number OrElse dates OrElse text) Then Return GetType(Object)
+            If text OrElse (dates AndAlso (whole OrElse number)) Then Return GetType(String)
             If dates Then Return GetType(Date)
             If number Then Return GetType(Double)
             Return If(big, GetType(Long), GetType(Integer))
         End Function
 
         Friend Shared Function ToType(ByVal value As Object, ByVal type As Type) As Object
-            If IsDBNull(value) OrElse value.GetType() Is type Then Return value
+            If IsDBNull(value) OrElse value.GetType() Is type OrElse type Is GetType(Object) Then Return value
             If type Is GetType(Date) AndAlso TypeOf value Is String Then Return ParseDate(CStr(value))
             Return Convert.ChangeType(value, type, CultureInfo.InvariantCulture)
         End Function
