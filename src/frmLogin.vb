@@ -47,7 +47,11 @@ Public Class frmLogin
         daLoginData = New OleDb.OleDbDataAdapter(strSQL, WorkLogDB)
         daLoginData.SelectCommand.Parameters.AddWithValue("UserId", CStr(txtLogin.Value))
         daLoginData.SelectCommand.Parameters.AddWithValue("Password", CStr(txtPassword.Value))
-        daLoginData.Fill(dsLoginData)
+        Try
+            daLoginData.Fill(dsLoginData)
+        Finally
+            WorkLogDB.Close()
+        End Try
 
         If dsLoginData.Tables(0).Rows.Count > 0 Then
             Proceed = True
@@ -56,7 +60,6 @@ Public Class frmLogin
             Proceed = False
         End If
 
-        WorkLogDB.Close()
         dsLoginData.Dispose()
         daLoginData.Dispose()
 

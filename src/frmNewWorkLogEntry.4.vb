@@ -37,7 +37,7 @@ Partial Public Class frmNewWorkLogEntry
         ' Status value 2 is treated as closing the order. Closing needs Done set to Yes and, if
         ' other logs are still open, a Yes from the user.
         If m_Status.Value = 2 Then
-            If m_Done.Value = "No" Then
+            If m_Done.Value <> "Yes" Then
                 MsgBox("Please set Done to Yes first before closing the work order", MsgBoxStyle.Information)
                 Exit Sub
             End If

@@ -19,7 +19,7 @@ Partial Public Class frmNewWorkLogEntry
         ' Status 2 closes the work order. Done must be Yes first, and open logs on the same work
         ' order only prompt for confirmation.
         If m_Status.Value = 2 Then
-            If m_Done.Value = "No" Then
+            If m_Done.Value <> "Yes" Then
                 MsgBox("Please set Done to Yes first before closing the work order", MsgBoxStyle.Information)
                 Exit Sub
             End If
@@ -44,8 +44,7 @@ Partial Public Class frmNewWorkLogEntry
         ' OLE DB parameters are matched by position, not name, so each optional "?" here must be
         ' paired with an AddWithValue call under the same condition and in the same order below.
         ' The optional Hours and Downtime pieces each carry their own trailing comma. Dates are
-        ' written straight into the SQL as #MM-dd-yyyy hh:mm tt# literals rather than as
-        ' parameters.
+        ' parameters too, so the machine's culture does not change how they are read.
         oleQuery = "UPDATE ShiftLog SET " _
                                 & "Shift = ?, " _
                                 & "EmployeeNo = ?" _
@@ -58,8 +57,8 @@ Partial Public Class frmNewWorkLogEntry
                                 & IIf(m_DownTime.Text <> "", ",Downtime =?,", ",") _
                                 & "Comments = ?, " _
                                 & "LocationNo = ?," _
-                                & "DateStart =#" & Format(m_DateStart.Value, "MM-dd-yyyy hh:mm tt") & "#," _
-                                & "DateEnd =#" & Format(m_DateEnd.Value, "MM-dd-yyyy hh:mm tt") & "#" _
+                                & "DateStart =?," _
+                                & "DateEnd =?" _
                                  & " WHERE ID =?"
 
         cmdQuery.CommandText = oleQuery
@@ -82,6 +81,8 @@ Partial Public Class frmNewWorkLogEntry
         ' Single quotes are stripped from comments here and in the labour comment.
         cmdQuery.Parameters.AddWithValue("?", Replace(m_Comments.Text, "'", ""))
         cmdQuery.Parameters.AddWithValue("?", Convert.ToString(m_Location.Value))
+        cmdQuery.Parameters.AddWithValue("?", m_DateStart.Value)
+        cmdQuery.Parameters.AddWithValue("?", m_DateEnd.Value)
         cmdQuery.Parameters.AddWithValue("?", m_ID.Text)
 
         cmdQuery.ExecuteNonQuery()
@@ -134,7 +135,7 @@ Partial Public Class frmNewWorkLogEntry
             oleQuery = "UPDATE WorkorderLabor Set EmployeeNo =?," _
                             & "Comment =?,TotHour = ?" _
                             & ",HourlySalary =?" _
-                            & ",StartDate=#" & Format(m_DateStart.Value, "MM-dd-yyyy hh:mm tt") & "#,EndDate =#" & Format(m_DateEnd.Value, "MM-dd-yyyy hh:mm tt") & "#," _
+                            & ",StartDate=?,EndDate =?," _
                             & "TotCost = ? WHERE WorkorderLaborID = ?"
             cmdQuery.CommandText = oleQuery
             cmdQuery.Parameters.Clear()
@@ -143,6 +144,8 @@ Partial Public Class frmNewWorkLogEntry
             ' Empty hours are sent as "0".
             cmdQuery.Parameters.AddWithValue("?", IIf(CStr(m_Hours.Value) = "", "0", Convert.ToString(m_Hours.Value)))
             cmdQuery.Parameters.AddWithValue("?", CStr(GetNormalRateOfEmployee()))
+            cmdQuery.Parameters.AddWithValue("?", m_DateStart.Value)
+            cmdQuery.Parameters.AddWithValue("?", m_DateEnd.Value)
             cmdQuery.Parameters.AddWithValue("?", CStr(LaborCost))
             cmdQuery.Parameters.AddWithValue("?", txtLaborId.Text)
             cmdQuery.ExecuteNonQuery()

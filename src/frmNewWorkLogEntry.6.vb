@@ -11,7 +11,7 @@ Partial Public Class frmNewWorkLogEntry
 
     Private Sub UpdateClosedWorkorders()
         'This function will update closed workorders' actual maintenance
-        Dim ActDateStart, ActDateEnd As Date
+        Dim ActDateStart As Object = DBNull.Value, ActDateEnd As Object = DBNull.Value
         Dim cmdAddWo As OleDbCommand
         Dim strAddWO, strTemplate As String
         strTemplate = "SELECT Min(workorderlabor.StartDate) AS MinOfStartDate, Max(workorderlabor.EndDate) AS MaxOfEndDate " & _
@@ -28,7 +28,7 @@ Partial Public Class frmNewWorkLogEntry
         adpMaintDate.Fill(dtMaintDate)
 
         ' Min and Max return one row even when there is no labour. The dates are then null, and
-        ' each variable keeps the Date type's default value, which is what the UPDATE writes.
+        ' each variable keeps its null, which is what the UPDATE writes.
         If dtMaintDate.Tables(0).Rows.Count > 0 Then
             If Not IsDBNull(dtMaintDate.Tables(0).Rows(0).Item(0)) Then
                 ActDateStart = dtMaintDate.Tables(0).Rows(0).Item(0)
@@ -47,12 +47,12 @@ Partial Public Class frmNewWorkLogEntry
         ' is never run.
         cmdAddWo = New OleDbCommand(strAddWO, WorkLogDB)
 
-        ' The dates are written into the SQL as #...# literals in month-day-year order with a
-        ' 12-hour clock, independent of the machine's culture. Only the work order number is a
-        ' parameter.
-        strAddWO = "UPDATE Workorders SET ActDateStart =#" & Format(ActDateStart, "MM-dd-yyyy hh:mm tt") & "#,ActDateEnd=#" & Format(ActDateEnd, "MM-dd-yyyy hh:mm tt") & "# WHERE WorkorderNo = ?"
+        ' The dates are parameters, so the machine's culture does not change how they are read.
+        strAddWO = "UPDATE Workorders SET ActDateStart =?,ActDateEnd=? WHERE WorkorderNo = ?"
 
         cmdAddWo.CommandText = strAddWO
+        cmdAddWo.Parameters.AddWithValue("?", ActDateStart)
+        cmdAddWo.Parameters.AddWithValue("?", ActDateEnd)
         cmdAddWo.Parameters.AddWithValue("?", m_WorkorderNo.Text)
 
         cmdAddWo.ExecuteNonQuery()
@@ -123,8 +123,8 @@ Partial Public Class frmNewWorkLogEntry
             ' part number back into this combo. The two handlers must keep producing the same pair
             ' of values.
             column = cboPartNo.DisplayLayout.Bands(0).Columns("StockDescription")
-            ' SelectedRow is read without a check, so the typed text is expected to match a row in
-            ' the dropdown list.
+            ' Text typed so far that matches no row of the dropdown list has no row to read.
+            If cboPartNo.SelectedRow Is Nothing Then Exit Sub
             cboPartDescription.Text = cboPartNo.SelectedRow.GetCellValue(column)
             column = cboPartNo.DisplayLayout.Bands(0).Columns("AvgPrice")
             If IsDBNull(cboPartNo.SelectedRow.GetCellValue(column)) = False Then
@@ -154,6 +154,7 @@ Partial Public Class frmNewWorkLogEntry
         Dim column As UltraGridColumn
         If cboPartDescription.Text <> System.String.Empty Then
             column = cboPartDescription.DisplayLayout.Bands(0).Columns("StockNo")
+            If cboPartDescription.SelectedRow Is Nothing Then Exit Sub
             cboPartNo.Text = cboPartDescription.SelectedRow.GetCellValue(column)
             column = cboPartDescription.DisplayLayout.Bands(0).Columns("AvgPrice")
             If IsDBNull(cboPartDescription.SelectedRow.GetCellValue(column)) = False Then
@@ -350,17 +351,17 @@ Partial Public Class frmNewWorkLogEntry
         If lstPartList.Selected.Rows.Count = 0 Then
             Exit Sub
         End If
-        SelectedRow = lstPartList.Selected.Rows.Item(i)
         ' A null IssueID marks a row that cmdAdd_Click put only into the in-memory list and never
-        ' saved, so it is removed from the grid without any database call. i is still 0 here, so
-        ' only the first selected row is tested.
-        If IsDBNull(SelectedRow.Cells(0).Value) = True Then
-            SelectedRow.Delete()
-            Exit Sub
-        End If
+        ' saved, so each such selected row is removed from the grid without any database call.
+        For i = lstPartList.Selected.Rows.Count - 1 To 0 Step -1
+            SelectedRow = lstPartList.Selected.Rows.Item(i)
+            If IsDBNull(SelectedRow.Cells(0).Value) = True Then
+                SelectedRow.Delete()
+            End If
+        Next
         If lstPartList.Selected.Rows.Count > 0 Then
             If MsgBox("Are you sure you want to delete this record?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                For i = 0 To lstPartList.Selected.Rows.Count - 1
+                For i = lstPartList.Selected.Rows.Count - 1 To 0 Step -1
                     SelectedRow = lstPartList.Selected.Rows.Item(i)
                     cmdDel = New OleDbCommand(strDel, WorkLogDB)
                     ' The command is created with empty text. This DELETE is set as CommandText
@@ -373,9 +374,9 @@ Partial Public Class frmNewWorkLogEntry
                     cmdDel.Parameters.AddWithValue("?", SelectedRow.Cells(0).Value)
                     cmdDel.ExecuteNonQuery()
                     cmdDel.Dispose()
+                    ' The row leaves the grid too, and the unsaved rows stay in it.
+                    SelectedRow.Delete()
                 Next
-                'now lstPartList will be updated and reflect the deleted row
-                PopulateMaterialList()
             End If
         End If
     End Sub

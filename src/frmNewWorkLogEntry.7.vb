@@ -246,7 +246,7 @@ Partial Public Class frmNewWorkLogEntry
         Dim objDataSet As DataSet
 
         ' With no employee selected, no employee row or a NULL rate, the result is 0.
-        If IsDBNull(Me.m_Employee.Value) Or Me.m_Employee.Value = "" Then
+        If IsDBNull(Me.m_Employee.Value) OrElse Me.m_Employee.Value = "" Then
         Else
             sSQL = "SELECT HourlySalary FROM Employees WHERE EmployeeNo = ?"
             objDataSet = New DataSet

@@ -31,10 +31,10 @@ Partial Public Class frmSearchCategory
             End If
 
             blnDataFilterExists = True
-            ' Jet/Access reads #...# date literals as month/day, so "M/d/yyyy" keeps the date
-            ' right in any locale. For example, 3 April becomes #4/3/yyyy#. BETWEEN includes both
-            ' ends.
-            strFilter = " WHERE DT BETWEEN #" & Format(CDate(m_StartDate.Text), "M/d/yyyy") & "# And #" & Format(CDate(m_EndDate.Text), "M/d/yyyy") & "#"
+            ' Jet/Access reads #...# date literals as month/day, so "MM-dd-yyyy" keeps the date
+            ' right in any locale ("/" would become the machine's date separator). For example,
+            ' 3 April becomes #04-03-yyyy#. BETWEEN includes both ends.
+            strFilter = " WHERE DT BETWEEN #" & Format(CDate(m_StartDate.Text), "MM-dd-yyyy") & "# And #" & Format(CDate(m_EndDate.Text), "MM-dd-yyyy") & "#"
 
         End If
         If m_AssetNoTick.Checked = True Then

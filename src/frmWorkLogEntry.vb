@@ -319,6 +319,7 @@ Public Class frmWorkLogEntry
     End Sub
 
     Private Sub frmWorkLogEntry_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        CloseDatabase()
         ' If this form is coming from LOGIN form
         If Not myLoginForm Is Nothing Then
             myLoginForm.txtPassword.Text = Nothing

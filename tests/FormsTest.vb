@@ -11,6 +11,7 @@ Public MustInherit Class FormsTest
 
     Protected ReadOnly Path As String = TestDb.Create()
     Protected ReadOnly Today As String = Date.Today.ToString("yyyy-MM-dd HH:mm:ss")
+    Private ReadOnly Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
         Dim settings As Global.WorkLog.My.MySettings = Global.WorkLog.My.MySettings.Default
@@ -21,11 +22,21 @@ Public MustInherit Class FormsTest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
         For pass As Integer = 1 To 3
             For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 open.Dispose()
             Next
         Next
+    End Sub
+
+    ''' <summary>The rest of the test runs as on a machine that writes dates 12.31.2026 and no AM/PM marker.</summary>
+    Protected Shared Sub UseDottedDatesWithoutAmPm()
+        Dim dotted As Globalization.CultureInfo = CType(Globalization.CultureInfo.GetCultureInfo("en-US").Clone(), Globalization.CultureInfo)
+        dotted.DateTimeFormat.DateSeparator = "."
+        dotted.DateTimeFormat.AMDesignator = ""
+        dotted.DateTimeFormat.PMDesignator = ""
+        Threading.Thread.CurrentThread.CurrentCulture = dotted
     End Sub
 
     Protected Function LoggedIn() As frmWorkLogEntry

@@ -101,6 +101,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub Closing_NeedsDoneAsksAboutOpenLogsAndWritesActualDatesAndEveryLogsStatus()
+        UseDottedDatesWithoutAmPm()
         Dim list As frmWorkLogEntry = LoggedIn()
         AddLog("E2", 1, 0)
         Dim day As Date = Date.Today.AddDays(-1)
@@ -127,8 +128,10 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub ClosingAPreventiveOrderFromAnEditClosesItsScheduleWithTheNextDate()
+    Public Sub ClosingAPreventiveOrderFromAnEditClosesItsScheduleAndWritesNoActualDatesWithoutLabour()
+        UseDottedDatesWithoutAmPm()
         Dim list As frmWorkLogEntry = ListWithALog("0000000040")
+        TestDb.Rows(Path, "DELETE FROM WorkorderLabor")
         Dim done As New Date(2026, 5, 30, 16, 0, 0)
         Dim messages = Edit(list, Sub(entry)
                                       Assert.True(entry.m_Assets.ReadOnly)
@@ -142,7 +145,9 @@ Public Class RuleTests
         Dim schedule As DataRow = TestDb.Rows(Path, "SELECT CAST(ActualCompDate AS TEXT) AS ActualCompDate, CAST(NextDate AS TEXT) AS NextDate FROM PMSchedule").Rows(0)
         Assert.Equal(done.Date, CDate(schedule("ActualCompDate")))
         Assert.Equal(done.Date.AddDays(21), CDate(schedule("NextDate")))
-        Assert.Equal(2L, TestDb.Value(Path, "SELECT WorkStatus FROM workorders WHERE WorkorderNo = '0000000040'"))
+        Dim order As DataRow = TestDb.Rows(Path, "SELECT * FROM workorders WHERE WorkorderNo = '0000000040'").Rows(0)
+        Assert.Equal({2L, DBNull.Value, DBNull.Value}, {order("WorkStatus"), order("ActDateStart"), order("ActDateEnd")})
+        Assert.Equal(done, TestDb.Value(Path, "SELECT DateEnd FROM ShiftLog"))
     End Sub
 
     <Fact>
@@ -157,7 +162,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub Materials_AreCheckedAgainstTheStockBalanceUnlessNegativeIsAllowedAndUnsavedRowsGoWithoutAsking()
+    Public Sub Materials_AreCheckedAgainstTheStockBalanceUnlessNegativeIsAllowedAndDeletingKeepsUnselectedUnsavedRows()
         Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       entry.tbWorkLog.SelectedTab = entry.tbWorkLog.Tabs(1).TabPage
@@ -174,8 +179,16 @@ Public Class RuleTests
                                       GridMouse.SelectRow(entry.lstPartList, 2)
                                       entry.cmdDelete.PerformClick()
                                       Assert.Equal(2, Shown(entry.lstPartList).Rows.Count)
-                                  End Sub)
-        Assert.Equal({"Quantity entered is more than stock balance at store.Please try again"}, messages)
+                                      entry.cboPartNo.Text = "S9"
+                                      entry.cboPartDescription.Text = "Chain"
+                                      add("S2", "5")
+                                      GridMouse.SelectRow(entry.lstPartList, 0)
+                                      GridMouse.View(entry.lstPartList).Rows(2).Selected = True
+                                      entry.cmdDelete.PerformClick()
+                                      Assert.Equal({7.0}, Shown(entry.lstPartList).DefaultView.Cast(Of DataRowView).Select(Function(r) CDbl(r("Quantity"))).ToArray())
+                                  End Sub, "OK", "Yes")
+        Assert.Equal({"Quantity entered is more than stock balance at store.Please try again", "Are you sure you want to delete this record?"}, messages)
+        Assert.Empty(Column("SELECT IssueID FROM Issue"))
     End Sub
 
     <Fact>
@@ -223,6 +236,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub Search_CombinesTheTickedCriteriaAndAsksForAnEmptyOne()
+        UseDottedDatesWithoutAmPm()
         Dim list As frmWorkLogEntry = LoggedIn()
         AddLog("E1", 1, 0)
         AddLog("E2", 1, 0)
@@ -239,7 +253,7 @@ Public Class RuleTests
         search.m_StartDate.Value = Date.Today.AddDays(-2)
         search.m_StatusTick.Checked = True
         search.m_Status.Value = 1
-        search.btnSubmitSearch.PerformClick()
+        Assert.Empty(Ui.Run(Sub() search.btnSubmitSearch.PerformClick()))
         Assert.Equal({1}, Shown(list.lstWorkLog).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))).ToArray())
     End Sub
 

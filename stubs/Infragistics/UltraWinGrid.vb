@@ -732,13 +732,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        ''' <summary>
-        ''' Raises ValueChanged when Value differs from the last one raised; with LimitToList only for a
-        ''' row of the list or an empty text.
-        ''' </summary>
+        ''' <summary>Raises ValueChanged when Value differs from the last one raised.</summary>
         Private Sub CheckValueChanged()
             If m_Busy OrElse m_Rows Is Nothing Then Return
-            If LimitToList AndAlso MyBase.Text <> "" AndAlso SelectedDataRow() Is Nothing Then Return
             Dim v As Object = Value
             If Object.Equals(v, m_LastValue) Then Return
             m_LastValue = v

@@ -166,10 +166,10 @@ Namespace Global.System.Data.OleDb
                 ElseIf c = "#"c Then
                     j = sql.IndexOf("#"c, j) + 1
                     If j = 0 Then Throw New InvalidOperationException("Syntax error in date in query expression '" & sql.Substring(i) & "'.")
-                    ' Format wrote the literal in the current culture (AM/PM, date separator).
+                    ' Jet reads a literal month first with "/" or "-", whatever the machine's culture.
                     Dim text As String = sql.Substring(i + 1, j - i - 2).Trim(), literal As Date
                     If Not Date.TryParseExact(text, LiteralForms, CultureInfo.InvariantCulture, DateTimeStyles.AllowWhiteSpaces, literal) Then
-                        literal = Date.ParseExact(text, LiteralForms, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces)
+                        Throw New InvalidOperationException("Syntax error in date in query expression '" & sql.Substring(i) & "'.")
                     End If
                     t.Add("'" & literal.ToString(StoredDate, CultureInfo.InvariantCulture) & "'")
                     i = j
