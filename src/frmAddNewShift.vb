@@ -31,36 +31,36 @@ Partial Public Class frmAddNewShift
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim iLoopCounter As Integer
-        Dim dtFinalAssociatesDataset As New DataSet("ShiftChanges")
-        Dim sqlChangesString, ConcatenatedShiftsList As String
+        Dim dtShiftChanges As New DataSet("ShiftChanges")
+        Dim sqlChangesString, shiftName As String
         sqlChangesString = String.Empty
         If dtShiftList.HasChanges = True Then
             Dim oleWriteCommand As New OleDb.OleDbCommand(sqlChangesString, WorkLogDB)
             ' GetChanges returns a copy with only the added, modified and deleted rows, so rolling
             ' rows back here leaves dtShiftList untouched.
-            dtFinalAssociatesDataset = dtShiftList.GetChanges()
-            For iLoopCounter = 0 To dtFinalAssociatesDataset.Tables(0).Rows.Count - 1
+            dtShiftChanges = dtShiftList.GetChanges()
+            For iLoopCounter = 0 To dtShiftChanges.Tables(0).Rows.Count - 1
                 ' OleDb parameters are matched to each "?" by position, so the previous row's
                 ' values must be removed.
                 oleWriteCommand.Parameters.Clear()
-                If dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Added Then
+                If dtShiftChanges.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Added Then
                     sqlChangesString = "INSERT INTO ShiftType(ShiftTypes) VALUES(?)"
-                    oleWriteCommand.Parameters.AddWithValue("?", dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).Item(0))
-                ElseIf dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Modified Then
-                    ConcatenatedShiftsList = dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).Item(0)
+                    oleWriteCommand.Parameters.AddWithValue("?", dtShiftChanges.Tables(0).Rows(iLoopCounter).Item(0))
+                ElseIf dtShiftChanges.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Modified Then
+                    shiftName = dtShiftChanges.Tables(0).Rows(iLoopCounter).Item(0)
                     ' Read the new name first, then roll the copy back so Item(0) gives the old
                     ' name that the WHERE clause must match.
-                    dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).RejectChanges()
+                    dtShiftChanges.Tables(0).Rows(iLoopCounter).RejectChanges()
                     sqlChangesString = "UPDATE ShiftType SET ShiftTypes = ? WHERE ShiftTypes = ?"
-                    oleWriteCommand.Parameters.AddWithValue("?", ConcatenatedShiftsList)
-                    oleWriteCommand.Parameters.AddWithValue("?", dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).Item(0))
-                ElseIf dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Deleted Then
+                    oleWriteCommand.Parameters.AddWithValue("?", shiftName)
+                    oleWriteCommand.Parameters.AddWithValue("?", dtShiftChanges.Tables(0).Rows(iLoopCounter).Item(0))
+                ElseIf dtShiftChanges.Tables(0).Rows(iLoopCounter).RowState = DataRowState.Deleted Then
                     ' A deleted row cannot be read, so it is restored first and then its value is
                     ' used to find the row to delete.
-                    dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).RejectChanges()
-                    ConcatenatedShiftsList = dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).Item(0)
+                    dtShiftChanges.Tables(0).Rows(iLoopCounter).RejectChanges()
+                    shiftName = dtShiftChanges.Tables(0).Rows(iLoopCounter).Item(0)
                     sqlChangesString = "DELETE FROM  ShiftType WHERE ShiftTypes = ?"
-                    oleWriteCommand.Parameters.AddWithValue("?", dtFinalAssociatesDataset.Tables(0).Rows(iLoopCounter).Item(0))
+                    oleWriteCommand.Parameters.AddWithValue("?", dtShiftChanges.Tables(0).Rows(iLoopCounter).Item(0))
                 End If
                 oleWriteCommand.CommandText = sqlChangesString
                 ' Unlike Fill, this needs WorkLogDB to be open already.

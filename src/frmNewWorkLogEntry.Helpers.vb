@@ -6,10 +6,6 @@ Partial Public Class frmNewWorkLogEntry
     Inherits System.Windows.Forms.Form
 
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Function GetHighestDowntime() As Double
 
         Dim sSQL As String
@@ -194,7 +190,6 @@ Partial Public Class frmNewWorkLogEntry
         ' '2' are touched.
         sSQL = "UPDATE PMSchedule SET ActualCompDate = '" & Format(m_DateEnd.Value, "Short Date") & "',NextDate =DateAdd('d',Frequency * FreqUnits,'" & Format(m_DateEnd.Value, "Short Date") & "') WHERE PmNo = ? ANd TypePMGen = '2'"
         objCommand = New OleDbCommand(sSQL, Me.WorkLogDB)
-        objCommand.CommandText = sSQL
         ' When PmNo is Nothing, an empty string is sent instead.
         objCommand.Parameters.AddWithValue("@PmNo", If(Me.PmNo, ""))
         objCommand.ExecuteNonQuery()

@@ -26,11 +26,11 @@ Partial Public Class frmNewWorkLogEntry
     End Sub
 
     Private Sub btnAssetSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAssetSearch.Click
-        Dim SearchWorkOrder As New frmSearchList
-        SearchWorkOrder.WorkLogDB = WorkLogDB
-        SearchWorkOrder.formWorkLog = Me
-        SearchWorkOrder.searchType = SearchCriteria.Asset
-        SearchWorkOrder.ShowDialog(Me)
+        Dim SearchAsset As New frmSearchList
+        SearchAsset.WorkLogDB = WorkLogDB
+        SearchAsset.formWorkLog = Me
+        SearchAsset.searchType = SearchCriteria.Asset
+        SearchAsset.ShowDialog(Me)
     End Sub
 
     ''' <summary>
@@ -40,12 +40,9 @@ Partial Public Class frmNewWorkLogEntry
     ''' </summary>
     Private Sub PopulateComboBox(ByVal strCmd As String, ByVal TargetComboBox As Infragistics.Win.UltraWinGrid.UltraCombo)
         Dim da As OleDbDataAdapter
-        Dim cmd As OleDbCommand
         Dim SqlDs As DataSet
 
         SqlDs = New DataSet
-        cmd = New OleDbCommand
-        cmd.CommandText = strCmd
         da = New OleDbDataAdapter(strCmd, WorkLogDB)
         da.Fill(SqlDs)
         TargetComboBox.DataSource = SqlDs

@@ -68,15 +68,15 @@ Partial Public Class frmNewWorkLogEntry
         'This procedure will populate part list by adding a new row
         Dim tblPartList As DataTable
         Dim dr As DataRow
-        If cboPartNo.Text = System.String.Empty Or IsDBNull(cboPartNo.Text = System.String.Empty) = True Then
+        If cboPartNo.Text = System.String.Empty Or IsDBNull(cboPartNo.Text) = True Then
             MsgBox("Please enter part number", MsgBoxStyle.Information)
             Exit Sub
         End If
-        If cboPartDescription.Text = System.String.Empty Or IsDBNull(cboPartDescription.Text = System.String.Empty) = True Then
+        If cboPartDescription.Text = System.String.Empty Or IsDBNull(cboPartDescription.Text) = True Then
             MsgBox("Please enter part description", MsgBoxStyle.Information)
             Exit Sub
         End If
-        If txtPartQty.Text = System.String.Empty Or IsDBNull(txtPartQty.Text = System.String.Empty) = True Then
+        If txtPartQty.Text = System.String.Empty Or IsDBNull(txtPartQty.Text) = True Then
             MsgBox("Please enter part quantity", MsgBoxStyle.Information)
             Exit Sub
         End If

@@ -61,8 +61,7 @@ Partial Public Class frmNewWorkLogEntry
         End If
 
         Dim strWorklogCmd As String = ""
-        Dim i As Integer
-        strWorklogCmd = ""
+        Dim laborId As Integer
         Dim cmdInsWorklog As New OleDbCommand(strWorklogCmd, WorkLogDB)
         If isNewWO Then
             ' A new order takes its number from getLastWorkorderNo() before the insert. Writing it
@@ -118,11 +117,11 @@ Partial Public Class frmNewWorkLogEntry
 
         ' Turns the employee rate into the total cost, for example a rate of 25 and 4 hours gives
         ' 100. Empty hours gives 0.
-        Dim labora_rate As Double = GetNormalRateOfEmployee()
+        Dim laborCost As Double = GetNormalRateOfEmployee()
         If m_Hours.Value = "" Then
-            labora_rate = 0
+            laborCost = 0
         Else
-            labora_rate = labora_rate * m_Hours.Value
+            laborCost = laborCost * m_Hours.Value
         End If
 
         strWorklogCmd = "INSERT INTO WorkorderLabor(WorkorderNo,EmployeeNo,Comment,TotHour,HourlySalary,StartDate,EndDate,TotCost) " &
@@ -137,7 +136,7 @@ Partial Public Class frmNewWorkLogEntry
         cmdInsWorklog.Parameters.AddWithValue("@HourlySalary", GetNormalRateOfEmployee())
         cmdInsWorklog.Parameters.AddWithValue("@StartDate", m_DateStart.Value)
         cmdInsWorklog.Parameters.AddWithValue("@EndDate", m_DateEnd.Value)
-        cmdInsWorklog.Parameters.AddWithValue("@TotCost", labora_rate)
+        cmdInsWorklog.Parameters.AddWithValue("@TotCost", laborCost)
 
         cmdInsWorklog.CommandText = strWorklogCmd
         cmdInsWorklog.ExecuteNonQuery()
@@ -146,7 +145,7 @@ Partial Public Class frmNewWorkLogEntry
         ' Must run straight after the labor insert. The highest id is taken as that new row and is
         ' stored in ShiftLog.LaborCode to link the two rows.
         cmdInsWorklog.CommandText = "SELECT MAx(WorkorderLaborId) FROM WorkorderLabor"
-        i = cmdInsWorklog.ExecuteScalar
+        laborId = cmdInsWorklog.ExecuteScalar
         strWorklogCmd = "INSERT INTO ShiftLog(DT,Shift, EmployeeNo, Hours, WorkOrderNo, Status, Asset, Done, FailureCode, DownTime, Comments, LocationNo,DateStart,DateEnd,LaborCode) " &
                         " VALUES (?, ?, ?, ?, ?,"
         strWorklogCmd = strWorklogCmd & "?,?, ?, ?,"
@@ -165,7 +164,7 @@ Partial Public Class frmNewWorkLogEntry
         cmdInsWorklog.Parameters.AddWithValue("@LocationNo", CStr(m_Location.Value))
         cmdInsWorklog.Parameters.AddWithValue("@DateStart", m_DateStart.Value)
         cmdInsWorklog.Parameters.AddWithValue("@DateEnd", m_DateEnd.Value)
-        cmdInsWorklog.Parameters.AddWithValue("@LaborCode", i)
+        cmdInsWorklog.Parameters.AddWithValue("@LaborCode", laborId)
         cmdInsWorklog.CommandText = strWorklogCmd
         cmdInsWorklog.ExecuteNonQuery()
 

@@ -33,8 +33,8 @@ Partial Public Class frmNewWorkLogEntry
 
 
         Dim oleQuery As String = ""
-        Dim Integer1 As Integer
-        Dim oleResultTable As DataTable
+        Dim rowIndex As Integer
+        Dim addedPartRows As DataTable
         ' One command is reused for every statement. Parameters are cleared and CommandText
         ' replaced before each execute.
         Dim cmdQuery As New OleDbCommand(oleQuery, WorkLogDB)
@@ -164,25 +164,25 @@ Partial Public Class frmNewWorkLogEntry
 
         ' Only part rows added since the table last accepted changes are written to ISSUE.
         ' Modified or deleted rows are not. GetChanges returns Nothing when no rows were added.
-        oleResultTable = dtPartList.Tables(0).GetChanges(DataRowState.Added)
-        Integer1 = 0
+        addedPartRows = dtPartList.Tables(0).GetChanges(DataRowState.Added)
+        rowIndex = 0
 
-        If oleResultTable Is Nothing Then
+        If addedPartRows Is Nothing Then
             'Nothing to update
         Else
-            For Integer1 = 0 To (oleResultTable.Rows.Count - 1)
+            For rowIndex = 0 To (addedPartRows.Rows.Count - 1)
                 oleQuery = "INSERT INTO ISSUE(StockNo,DateIssue,QtyIssue,WoNo,Price3) " & _
                      "Values (?,?,?,?,?)"
                 cmdQuery.CommandText = oleQuery
                 cmdQuery.Parameters.Clear()
-                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(oleResultTable.Rows(Integer1)("StockNo")))
-                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(oleResultTable.Rows(Integer1)("DateIssue")))
-                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(oleResultTable.Rows(Integer1)("Quantity")))
+                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(addedPartRows.Rows(rowIndex)("StockNo")))
+                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(addedPartRows.Rows(rowIndex)("DateIssue")))
+                cmdQuery.Parameters.AddWithValue("?", Convert.ToString(addedPartRows.Rows(rowIndex)("Quantity")))
                 cmdQuery.Parameters.AddWithValue("?", m_WorkorderNo.Text)
-                cmdQuery.Parameters.AddWithValue("?", CStr(CDbl(oleResultTable.Rows(Integer1)("Avg Price"))))
+                cmdQuery.Parameters.AddWithValue("?", CStr(CDbl(addedPartRows.Rows(rowIndex)("Avg Price"))))
                 cmdQuery.ExecuteNonQuery()
             Next
-            oleResultTable.Dispose()
+            addedPartRows.Dispose()
         End If
 
         cmdQuery.Dispose()

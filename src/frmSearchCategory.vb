@@ -114,8 +114,6 @@ Partial Public Class frmSearchCategory
     End Sub
     Private Sub PopulateComboBox(ByVal strCmd As String, ByVal TargetComboBox As Infragistics.Win.UltraWinGrid.UltraCombo)
         Dim myDataSet As New DataSet
-        Dim mySQLCMD As New OleDb.OleDbCommand
-        mySQLCMD.CommandText = strCmd
         Dim myDataAdapter As New OleDb.OleDbDataAdapter(strCmd, WorkLogDB)
         ' If the connection is closed, Fill opens it and closes it again afterwards.
         myDataAdapter.Fill(myDataSet)

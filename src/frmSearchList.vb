@@ -43,19 +43,15 @@ Public Class frmSearchList
         Dim SqlStr As String = ""
         Dim ds As New DataSet
         Dim da As OleDb.OleDbDataAdapter
-        Dim cmd As New OleDb.OleDbCommand
 
         Select Case searchType
-            Case 1
+            Case SearchCriteria.WorkOrder
                 ' The explicit NULL test is needed because PMType <> '2' is not true for a NULL.
                 ' The NOT IN test also drops orders with no matching WorkStatus row.
                 SqlStr = "SELECT Workorders.WorkorderNo AS [Work Order #], WorkType.WorkTypeDescription AS [Work Type],Workorders.WorkStatus,WorkStatus.WorkStatus AS [Work Status], Workorders.AssetNo,Assets.AssetDescription,Workorders.ProblemDescription AS [Problem Description], Employees.FirstName AS Requester, Workorders.ActionTaken, workpriority.WorkPriority AS [Work Priority], Workorders.DateReceived AS [Received Date], Employees.WorkPhone AS [Office Phone], Employees.Housephone AS [House Phone], Employees.HandPhone AS [Mobile Phone], WorkTrade.WorkTrade AS WorkTrade, Workorders.LocationNo AS [Location No], location.LocationDescription AS [Location Description], Workorders.PMTarStartDate AS [PM Target Start Date], Workorders.EstDateStart, Workorders.ActDateEnd,Workorders.FailureCauseCode, failurecause.FailureCauseDescription,Workorders.DownTime FROM (((((((Workorders LEFT JOIN Employees ON Workorders.RequestorNo = Employees.EmployeeNO) LEFT JOIN WorkType ON Workorders.WorkType = WorkType.WorkTypeID) LEFT JOIN WorkStatus ON Workorders.WorkStatus = WorkStatus.WorkStatusID) LEFT JOIN WorkTrade ON Workorders.WOTrade = WorkTrade.WorkTradeID) LEFT JOIN location ON Workorders.LocationNo = location.LocationNo) LEFT JOIN workpriority ON Workorders.WorkPriority = workpriority.WorkPriorityID) LEFT JOIN failurecause ON Workorders.FailureCauseCode = failurecause.FailureCauseCode) Left Join Assets on Workorders.AssetNo = Assets.AssetNumber WHERE ((WorkStatus.WorkStatusID) Not In (2,3) AND (PMType <> '2' or PMTYpe = '' or PMTYPE IS NULL)) ORDER BY Workorders.WorkorderNo DESC;"
-            Case 2
+            Case SearchCriteria.Asset
                 SqlStr = "SELECT Assets.AssetNumber AS [Asset #], Assets.AssetDescription AS [Asset Description], AssetStatus.AssetStatusDesc AS [Asset Status], Assets.LocationNo AS [Location No], Location.LocationDescription AS [Location Description], department.DepartmentDescription AS [Dept Desc],assetcategories.AssetCategory AS [Asset Category], employees.FirstName AS [Auth Employee], Assets.ModelNumber AS [Model Number], Assets.Manufacturer, Assets.Warranty_ContractExpiry AS [Warranty Exp Date], suppliers.SupplierName AS [Supplier Name], Assets.DateAcquired, Assets.DataDisposed,Assets.SerialNumber FROM (((((Assets LEFT JOIN Location ON Assets.LocationNo = Location.LocationNo) LEFT JOIN AssetStatus ON Assets.Status = AssetStatus.AssetStatusID) LEFT JOIN assetcategories ON Assets.AssetCatCode = assetcategories.AssetCatCode) LEFT JOIN department ON Assets.DepartmentNo = department.DepartmentNo) LEFT JOIN employees ON Assets.EmployeeNo = employees.EmployeeNO) LEFT JOIN suppliers ON Assets.Contractor = suppliers.SupplierNo ORDER BY Assets.AssetNumber"
         End Select
-
-        cmd.CommandText = SqlStr
-        cmd.CommandType = CommandType.Text
 
         ' Fill opens and closes WorkLogDB itself if it is closed.
         da = New OleDb.OleDbDataAdapter(SqlStr, WorkLogDB)
@@ -64,7 +60,7 @@ Public Class frmSearchList
         lstSearchList.DataSource = ds
 
         Select Case searchType
-            Case 1
+            Case SearchCriteria.WorkOrder
                 ' The raw status ID stays in the data because it is copied into m_Status. [Work
                 ' Status] shows the readable text instead.
                 lstSearchList.DisplayLayout.Bands(0).Columns("WorkStatus").Hidden = True
@@ -78,7 +74,7 @@ Public Class frmSearchList
     Private Sub lstSearchList_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles lstSearchList.DoubleClickRow
         Dim col As UltraGridColumn
         Select Case searchType
-            Case 1
+            Case SearchCriteria.WorkOrder
                 col = Me.lstSearchList.DisplayLayout.Bands(0).Columns("Work Order #")
                 If Not IsDBNull(e.Row.GetCellValue(col)) Then
                     formWorkLog.m_WorkorderNo.Text = e.Row.GetCellValue(col)
@@ -113,7 +109,7 @@ Public Class frmSearchList
                 End If
 
                 formWorkLog.UltraLabel9.Text = "Comments"
-            Case 2
+            Case SearchCriteria.Asset
                 col = Me.lstSearchList.DisplayLayout.Bands(0).Columns("Asset #")
                 If Not IsDBNull(e.Row.GetCellValue(col)) Then
                     formWorkLog.m_Assets.Text = e.Row.GetCellValue(col)

@@ -169,11 +169,11 @@ Public Class frmWorkLogEntry
     End Function
 
     Private Sub MenuOpenDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuOpenDatabase.Click
-        Dim frmDBPatH As New frmAddDBPath
+        Dim frmDBPath As New frmAddDBPath
 
         CloseDatabase()
-        frmDBPatH.prtWorkLogForm = Me
-        frmDBPatH.ShowDialog(Me)
+        frmDBPath.prtWorkLogForm = Me
+        frmDBPath.ShowDialog(Me)
         OpenDatabase()
 
     End Sub

@@ -5,14 +5,14 @@ Imports WorkLog
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' One short test a job of shared/DESIGN.md, driving the forms as the program does, on a database
-''' file made for the test.
+''' One short test for each thing a user does, driving the forms as the program does, on a
+''' database file made for the test.
 ''' </summary>
 Public Class JobTests
     Inherits FormsTest
 
     <Fact>
-    Public Sub Job01_StartShowsTheLoginAndAsksForADatabaseWhenTheSavedOneIsMissing()
+    Public Sub StartShowsTheLoginAndAsksForADatabaseWhenTheSavedOneIsMissing()
         Dim app As New Global.WorkLog.My.MyApplication
         app.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
         Assert.IsType(Of frmLogin)(GetType(ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app))
@@ -31,7 +31,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_ChoosingADatabaseAsksToAddTheLogTablesAndStoresItsPath()
+    Public Sub ChoosingADatabaseAsksToAddTheLogTablesAndStoresItsPath()
         Dim chosen As String = TestDb.Create()
         Dim login As New frmLogin
         login.Show()
@@ -52,7 +52,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_LoginOpensTheWorkLogAndClosingItShowsTheLoginCleared()
+    Public Sub LoginOpensTheWorkLogAndClosingItShowsTheLoginCleared()
         Dim list As frmWorkLogEntry = Nothing
         Assert.Empty(Ui.Run(Sub() list = LoggedIn()))
         Assert.True(list.Visible)
@@ -64,7 +64,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_TheListMakesTheLogTablesAndListsTheWorkDateWithTotals()
+    Public Sub TheListMakesTheLogTablesAndListsTheWorkDateWithTotals()
         Dim list As frmWorkLogEntry = LoggedIn()
         Assert.Equal("A", TestDb.Value(Path, "SELECT ShiftTypes FROM ShiftType"))
         AddLog("E1", 2.5, 1)
@@ -84,7 +84,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_NewEntryNumbersANewOrderAndWritesItsLabourAndLogRows()
+    Public Sub NewEntryNumbersANewOrderAndWritesItsLabourAndLogRows()
         Dim list As frmWorkLogEntry = LoggedIn()
         Dim messages = NewEntry(list, Sub(entry)
                                           entry.m_Shift.Text = "A"
@@ -111,7 +111,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_EditingAnEntryFillsItsFieldsAndUpdatesTheLogAndLabour()
+    Public Sub EditingAnEntryFillsItsFieldsAndUpdatesTheLogAndLabour()
         Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       Assert.Equal("Update", entry.btnSave.Text)
@@ -130,7 +130,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_MaterialsArePickedCheckedAddedSavedAndDeleted()
+    Public Sub MaterialsArePickedCheckedAddedSavedAndDeleted()
         Dim list As frmWorkLogEntry = ListWithALog()
         Dim messages = Edit(list, Sub(entry)
                                       Assert.True(entry.tbWorkLog.Tabs(1).Visible)
@@ -151,7 +151,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_DirectIssuesAreAddedAtOnceListedWithTotalsAndDeleted()
+    Public Sub DirectIssuesAreAddedAtOnceListedWithTotalsAndDeleted()
         Dim list As frmWorkLogEntry = ListWithALog()
         TestDb.Rows(Path, "DELETE FROM Direct")
         Dim messages = Edit(list, Sub(entry)
@@ -173,7 +173,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_LookUpListsCopyTheDoubleClickedOrderOrAssetIntoTheEntry()
+    Public Sub LookUpListsCopyTheDoubleClickedOrderOrAssetIntoTheEntry()
         Dim list As frmWorkLogEntry = LoggedIn()
         Dim entry As frmNewWorkLogEntry = Nothing
         Ui.Run(Sub() list.btnNewEntry.PerformClick(),
@@ -194,7 +194,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_EntryHelpersWorkOutHoursMergeTimesCheckNumbersAndFillDescriptions()
+    Public Sub EntryHelpersWorkOutHoursMergeTimesCheckNumbersAndFillDescriptions()
         Dim list As frmWorkLogEntry = LoggedIn()
         Dim messages = NewEntry(list, Sub(entry)
                                           entry.m_DateStart.Value = New Date(2026, 3, 4, 8, 0, 0)
@@ -219,7 +219,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_SearchFiltersTheListByTheTickedCriteria()
+    Public Sub SearchFiltersTheListByTheTickedCriteria()
         Dim list As frmWorkLogEntry = LoggedIn()
         AddLog("E1", 2, 0)
         AddLog("E2", 1, 0)
@@ -233,7 +233,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_TheShiftListSavesAddedAndRenamedShifts()
+    Public Sub TheShiftListSavesAddedAndRenamedShifts()
         Dim list As frmWorkLogEntry = LoggedIn()
         Ui.Run(Sub() list.ChangeShiftName.PerformClick(),
                Sub(f)
@@ -247,7 +247,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_AnOptionTickIsKeptAndAppendsTheCommentToTheProblem()
+    Public Sub AnOptionTickIsKeptAndAppendsTheCommentToTheProblem()
         Dim list As frmWorkLogEntry = LoggedIn()
         list.mnOverNonPm.PerformClick()
         Assert.True(list.mnOverNonPm.Checked)
@@ -265,7 +265,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_ExportWritesTheShownColumnsAndRowsToExcelReport()
+    Public Sub ExportWritesTheShownColumnsAndRowsToExcelReport()
         Dim list As frmWorkLogEntry = LoggedIn()
         AddLog("E1", 2, 0)
         AddLog("E2", 1, 0)
@@ -285,7 +285,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job15_ExitGoesBackToTheLogin()
+    Public Sub ExitGoesBackToTheLogin()
         Dim list As frmWorkLogEntry = LoggedIn()
         list.btnExit.PerformClick()
         Assert.True(list.IsDisposed OrElse Not list.Visible)
